@@ -1,0 +1,50 @@
+' Test helpers: a fresh working folder with the shipped Markisen.xml, and a closer for MsgBox windows.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Friend Module Hilfen
+
+    ''' <summary>
+    ''' Makes a new folder, copies the shipped Markisen.xml into it (changed by Ändern where given)
+    ''' and makes it the current directory.
+    ''' </summary>
+    Function Ordner(Optional ByVal mit_Datei As Boolean = True, Optional ByVal Ändern As Func(Of String, String) = Nothing) As String
+        Dim Pfad As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(Pfad)
+        If mit_Datei Then
+            Dim Inhalt As String = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Markisen.xml"))
+            If Ändern IsNot Nothing Then Inhalt = Ändern(Inhalt)
+            File.WriteAllText(Path.Combine(Pfad, "Markisen.xml"), Inhalt)
+        End If
+        Directory.SetCurrentDirectory(Pfad)
+        Return Pfad
+    End Function
+
+End Module
+
+''' <summary>
+''' While it lives, closes every message box that opens on this thread and keeps its text.
+''' </summary>
+Friend Class Meldungen
+    Implements IDisposable
+
+    Public ReadOnly Texte As New List(Of String)
+    Private WithEvents Uhr As New Timer With {.Interval = 50}
+
+    Public Sub New()
+        Uhr.Start()
+    End Sub
+
+    Private Sub Uhr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Uhr.Tick
+        For Each Fenster As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Fenster.GetType().Name = "MessageBoxForm" Then
+                Texte.Add(CStr(Fenster.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Fenster)))
+                Fenster.Close()
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Uhr.Dispose()
+    End Sub
+
+End Class
