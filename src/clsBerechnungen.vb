@@ -945,9 +945,9 @@ Public Class clsBerechnungen
 
         Markisenparameter.Preis = (Markisenparameter.K * Markisenparameter.Anzahl_Arme) * Konsolenpreis(Markisenparameter) * g_Rabatt
 
-        ' The format is the total count, a letter A..H for bracket 1..8, " / ", an amount and
+        ' The format is the total count, a letter A..H for bracket 1..8, " / ", the price and
         ' " EUR". The string handling below assumes a one-digit count.
-        Markisenparameter.Konsole = CStr(CType((Markisenparameter.K * Markisenparameter.Anzahl_Arme), Short)) + CStr(Chr(65 + Markisenparameter.Konsolennr - 1)) + " / " + CType(Konskosten, Integer).ToString + " EUR"
+        Markisenparameter.Konsole = CStr(CType((Markisenparameter.K * Markisenparameter.Anzahl_Arme), Short)) + CStr(Chr(65 + Markisenparameter.Konsolennr - 1)) + " / " + CType(Markisenparameter.Preis, Integer).ToString + " EUR"
         int_Konsole = (Markisenparameter.K * Markisenparameter.Anzahl_Arme)
         ' org_Konsole is the first bracket of each pair: 1 and 2 give A, 3 and 4 give C, and
         ' so on.
