@@ -185,6 +185,10 @@ Public Class clsBerechnungen
     Private akt_Version As String
     Private Version As struct_Version
     Private g_Rabatt As Double
+    ''' <summary>
+    ''' The price factor of a table run. Outside one it is 1.
+    ''' </summary>
+    Private Preisfaktor As Double = 1
 
     ''' <summary>
     ''' True when the caller fixed the arm count. Only then does the width-per-arm check apply.
@@ -1265,9 +1269,9 @@ Public Class clsBerechnungen
             Exit Sub
         End If
 
-        ' Konsole_suchen recomputes g_Rabatt from Rabatt at its start, so the prices written
-        ' below follow Rabatt.
-        g_Rabatt = g_Faktor
+        ' Konsole_suchen recomputes g_Rabatt from Rabatt and this factor at its start, so the
+        ' prices written below follow both.
+        Preisfaktor = g_Faktor
 
 
         ' Writes three files per wind class: brackets, pull-out forces and moments. Rows are
@@ -1503,6 +1507,7 @@ Public Class clsBerechnungen
 
 
         Tabelle_generieren_quer(Markisenparameter, mit_Alternativen)
+        Preisfaktor = 1
 
 
     End Sub
@@ -2124,9 +2129,9 @@ Public Class clsBerechnungen
         Dim arrayindex As Integer
         Dim Befestigung As struct_Markisenparameter
 
-        ' g_Rabatt is recomputed from Rabatt on every search and replaces any value set before
-        ' the call. For example, Rabatt 15 gives 0.85.
-        g_Rabatt = (100 - Rabatt) / 100
+        ' g_Rabatt is recomputed from Rabatt and the price factor on every search. For
+        ' example, Rabatt 15 gives 0.85, and 1.7 with a table run's factor 2.
+        g_Rabatt = (100 - Rabatt) / 100 * Preisfaktor
         ' Konsolen_Fix records whether the caller fixed the arm count. It must be read before
         ' FIXParameter_berechnen fills in a default count, which would make Anzahl_Arme
         ' nonzero.

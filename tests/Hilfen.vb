@@ -23,7 +23,7 @@ Friend Module Hilfen
     ''' The inputs of one search for the first row of the type named, as a caller fills them.
     ''' </summary>
     Function Markise(ByVal b As Berechnung.clsBerechnungen, ByVal Bezeichnung As String, ByVal Breite As Integer, ByVal Ausfall As Integer, ByVal Windklasse As Short, ByVal Untergrund As Short, Optional ByVal Decke As Boolean = False) As Berechnung.clsBerechnungen.struct_Markisenparameter
-        Dim m As Berechnung.clsBerechnungen.struct_Markisenparameter
+        Dim m As New Berechnung.clsBerechnungen.struct_Markisenparameter
         m.Markisentyp = Enumerable.Range(1, b.AnzMarSaetze).Select(Function(i) b.Markisenarten(i)).First(Function(t) t.Bezeichnung = Bezeichnung)
         m.Breite = Breite
         m.Ausfall = Ausfall
