@@ -778,7 +778,7 @@ Public Class clsBerechnungen
         If Markisenparameter.Fa = 0 Or Markisenparameter.Adin = 0 Then
             ' With Anzahl_Arme back at 0, the next call picks the default arm count again.
             Markisenparameter.Anzahl_Arme = 0
-            Markisenparameter.Mges = 0
+            Markisenparameter.M = 0
             Markisenparameter.Mges = 0
             Markisenparameter.Fb = 0
             Return False
