@@ -8,7 +8,7 @@ Friend Module Hilfen
     ''' and makes it the current directory.
     ''' </summary>
     Function Ordner(Optional ByVal mit_Datei As Boolean = True, Optional ByVal Ändern As Func(Of String, String) = Nothing) As String
-        Dim Pfad As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Dim Pfad As String = Path.Combine(Path.GetTempPath(), "Berechnung.Tests", Path.GetRandomFileName())
         Directory.CreateDirectory(Pfad)
         If mit_Datei Then
             Dim Inhalt As String = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Markisen.xml"))
@@ -17,6 +17,15 @@ Friend Module Hilfen
         End If
         Directory.SetCurrentDirectory(Pfad)
         Return Pfad
+    End Function
+
+    ''' <summary>
+    ''' The shipped data file, read as it is.
+    ''' </summary>
+    Function Daten() As DataSet
+        Dim ds As New DataSet
+        ds.ReadXml(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Markisen.xml"))
+        Return ds
     End Function
 
     ''' <summary>
