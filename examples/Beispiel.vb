@@ -6,7 +6,7 @@ Module Beispiel
         Console.OutputEncoding = New Text.UTF8Encoding(False)
         Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         Dim Berechnungen As New Berechnung.clsBerechnungen
-        Dim Markise As Berechnung.clsBerechnungen.struct_Markisenparameter
+        Dim Markise As New Berechnung.clsBerechnungen.struct_Markisenparameter
         Dim i As Integer
 
         If args.Length = 0 Then
