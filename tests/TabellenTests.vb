@@ -1,5 +1,3 @@
-Imports System.Text.RegularExpressions
-
 ''' <summary>
 ''' Two table runs through the dialog, at its preset factor 1,0 and at 2,0, each in its own folder.
 ''' </summary>
