@@ -20,7 +20,7 @@ Module Beispiel
         ElseIf args(0) = "version" Then
             Dim Version As Berechnung.clsBerechnungen.struct_Version = Berechnungen.show_Version()
             Console.WriteLine("Programmversion: " & Version.Programmversion & " / Datenversion: " & Version.Aktuell & " / " & Version.Ländercode)
-            Version = Berechnungen.has_new_Version(False)
+            Berechnungen.has_new_Version(False)
         Else
             Markise.Markisentyp = Berechnungen.Markisenarten(CInt(args(0)))
             Markise.Breite = CInt(args(1))
