@@ -37,14 +37,15 @@ Public Class LadenTests
     Public Sub Liste_stimmt_mit_der_Datei_ueberein()
         Ordner()
         Dim b As New Berechnung.clsBerechnungen
-        Dim Typen As DataTable = Daten().Tables("Markisentypen")
+        Dim Datei As DataSet = Daten()
+        Dim Typen As DataTable = Datei.Tables("Markisentypen")
         Assert.Equal(Typen.Rows.Count - 1, b.AnzMarSaetze)
         For i As Integer = 1 To b.AnzMarSaetze
             Dim Zeile As DataRow = Typen.Rows(i - 1)
             Dim Typ = b.Markisenarten(i)
             Assert.Equal({Zeile("Markisennr"), Zeile("Bezeichnung"), Zeile("Amin"), Zeile("Bmin"), CInt(Zeile("Bmax"))}, {Typ.Markisennr, Typ.Bezeichnung, Typ.Amin, Typ.Bmin, Typ.Bmax})
         Next
-        Assert.Equal(Daten().Tables("Befestigungskraefte").Columns.Cast(Of DataColumn).Count(Function(c) c.ColumnName Like "B#"), b.AnzBefestigungskräfte)
+        Assert.Equal(Datei.Tables("Befestigungskraefte").Columns.Cast(Of DataColumn).Count(Function(c) c.ColumnName Like "B#"), b.AnzBefestigungskräfte)
     End Sub
 
     <Fact>

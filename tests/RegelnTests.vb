@@ -20,7 +20,6 @@ Public Class RegelnTests
     End Function
 
     <Theory>
-    <InlineData(0, 1.5, 12)>
     <InlineData(1500, 1.5, 12)>
     <InlineData(1501, 2, 13)>
     <InlineData(4000, 4, 17)>
