@@ -1,5 +1,6 @@
 ''' <summary>
-''' Two table runs through the dialog, at its preset factor 1,0 and at 2,0, each in its own folder.
+''' Two table runs through the dialog, each in its own folder: at its preset factor 1,0, and at 2,0
+''' under a culture whose decimal separator is a point.
 ''' </summary>
 Public Class Tabellenlaeufe
     Implements IDisposable
@@ -7,10 +8,12 @@ Public Class Tabellenlaeufe
     Public ReadOnly Meldungen As New List(Of String)
     Public Geschlossen As Boolean = True
     Public ReadOnly Ordner1 As String = Lauf(Nothing)
-    Public ReadOnly Ordner2 As String = Lauf("2,0")
+    Public ReadOnly Ordner2 As String = Lauf("2,0", "en-US")
 
-    Private Function Lauf(ByVal Faktor As String) As String
+    Private Function Lauf(ByVal Faktor As String, Optional ByVal Kultur As String = Nothing) As String
         Dim Pfad As String = Ordner()
+        Dim Vorher = Globalization.CultureInfo.CurrentCulture
+        If Kultur IsNot Nothing Then Globalization.CultureInfo.CurrentCulture = New Globalization.CultureInfo(Kultur)
         Using m As New Meldungen
             Dim Dialog As New Berechnung.Tabellen
             Dialog.Show()
@@ -20,6 +23,7 @@ Public Class Tabellenlaeufe
             Geschlossen = Geschlossen And Dialog.IsDisposed
             Meldungen.AddRange(m.Texte)
         End Using
+        Globalization.CultureInfo.CurrentCulture = Vorher
         Return Pfad
     End Function
 
@@ -75,6 +79,22 @@ Public Class TabellenTests
         Application.DoEvents()
         Assert.True(Dialog.IsDisposed)
         Assert.Empty(Directory.GetFiles(Pfad, "*.csv"))
+    End Sub
+
+    <Fact>
+    Public Sub Erstellen_weist_einen_Faktor_ohne_Zahl_ab()
+        Dim Pfad As String = Ordner()
+        Dim Dialog As New Berechnung.Tabellen
+        Using m As New Meldungen
+            Dialog.Show()
+            Dialog.Controls("g_Faktor").Text = "abc"
+            CType(Dialog.Controls("btnTabellen_erstellen"), Button).PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Bitte einen Preisfaktor wie 1,0 eingeben !"}, m.Texte)
+        End Using
+        Assert.False(Dialog.IsDisposed)
+        Assert.Empty(Directory.GetFiles(Pfad, "*.csv"))
+        Dialog.Close()
     End Sub
 
     <Fact>
