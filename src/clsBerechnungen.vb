@@ -257,6 +257,7 @@ Public Class clsBerechnungen
 
             Markisenparameter.Fehler = "Fehler beim Lesen der Parametertabelle ! :" & ex.Message
             Fehler = True
+            If MyStreamReader IsNot Nothing Then MyStreamReader.Close()
             Errormessage(Markisenparameter.Fehler)
             Return False
 
@@ -326,6 +327,7 @@ Public Class clsBerechnungen
             If AS0 <> BCCsoll Or AS1 <> BADsoll Then
                 Markisenparameter.Fehler = "Datentabelle wurde verändert !"
                 Fehler = True
+                MyStreamReader.Close()
                 Errormessage(Markisenparameter.Fehler)
                 Return False
             End If
@@ -333,6 +335,7 @@ Public Class clsBerechnungen
 
             Markisenparameter.Fehler = "Datentabelle wurde verändert !"
             Fehler = True
+            MyStreamReader.Close()
             Errormessage(Markisenparameter.Fehler)
             Return False
 
@@ -655,9 +658,8 @@ Public Class clsBerechnungen
 
         End If
 
-        ' InStr > 1 requires "Vario" at the second character or later. A name that starts with
-        ' it gets Fvpt 0.
-        If InStr(Markisenparameter.Markisentyp.Bezeichnung, "Vario") > 1 Then
+        ' Any name containing "Vario", also at its start, gets the front-panel cloth force.
+        If InStr(Markisenparameter.Markisentyp.Bezeichnung, "Vario") > 0 Then
 
             Markisenparameter.VPnenn = 1.5
             Markisenparameter.Fvpt = Markisenparameter.Tuchgewicht_VP * Markisenparameter.Beff * Markisenparameter.VPnenn
@@ -1390,6 +1392,8 @@ Public Class clsBerechnungen
                                             End If
                                             '/*** Suchmarkise ***/
                                             If Not Konsole_suchen(Markisenparameter) Then
+                                                FileKonsolen.Close()
+                                                Preisfaktor = 1
                                                 MsgBox("Fehler", MsgBoxStyle.OkOnly)
                                                 Exit Sub
                                             End If
@@ -1679,6 +1683,7 @@ Public Class clsBerechnungen
                                         End If
                                         '/*** Suchmarkise ***/
                                         If Not Konsole_suchen(Markisenparameter) Then
+                                            FileKonsolen.Close()
                                             MsgBox("Fehler", MsgBoxStyle.OkOnly)
                                             Exit Sub
                                         End If
@@ -1933,6 +1938,9 @@ Public Class clsBerechnungen
                                             '/*** Suchmarkise ***/
 
                                             If Not Konsole_suchen(Markisenparameter) Then
+                                                FileKonsolenAS400.Close()
+                                                FileMomentenAS400.Close()
+                                                FileKraefteAS400.Close()
                                                 MsgBox("Fehler", MsgBoxStyle.OkOnly)
                                                 Exit Sub
                                             End If
