@@ -164,7 +164,7 @@ Public Class clsBerechnungen
     Private Max_Markisen As Integer
     Private Max_Befestigungsuntergruende As Integer
     ''' <summary>
-    ''' The force table has eight rows per type. The code uses the literal 8 as this stride.
+    ''' The force table has eight rows per type, so this is also its row stride.
     ''' </summary>
     Const Anzahl_Konsolentypen As Short = 8 'nur  4 Bohrlöcher auf Montageplatte 
     Private Markisenparameter As struct_Markisenparameter
@@ -575,9 +575,9 @@ Public Class clsBerechnungen
                 Exit Sub
         End Select
 
-        ' Cleo7040 is used here only as the number 12. Adin is read from parameters 12..17
-        ' according to the band, e.g. Acount 2 reads parameter 14.
-        Markisenparameter.Adin = Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, Cleo7040 + Markisenparameter.Acount)
+        ' Adin is read from parameters H..H + 5 (12..17) according to the band, e.g. Acount 2
+        ' reads parameter 14.
+        Markisenparameter.Adin = Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, H + Markisenparameter.Acount)
         ' Breite is 1000 times Bnenn, e.g. 4500 gives 4.5. Beff is 0.13 less, here 4.37.
         Markisenparameter.Bnenn = Markisenparameter.Breite / 1000
         Markisenparameter.Beff = Markisenparameter.Bnenn - 0.13
@@ -616,17 +616,18 @@ Public Class clsBerechnungen
         End If
 
 
-        ' Wind class 1 reads parameter 11 and class 2 reads parameter 10. Class 0 means no
-        ' wind load. Any other value, including a negative one, is stored back as 2.
+        ' Wind class 1 reads parameter 11 and class 2 reads parameter 10, the rows before H.
+        ' Class 0 means no wind load. Any other value, including a negative one, is stored back
+        ' as 2.
         Select Case Markisenparameter.Windklasse
 
             Case 0
                 Markisenparameter.q = 0
             Case 1, 2
-                Markisenparameter.q = Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, Cleo7040 - Markisenparameter.Windklasse)
+                Markisenparameter.q = Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, H - Markisenparameter.Windklasse)
             Case Else
                 Markisenparameter.Windklasse = 2
-                Markisenparameter.q = Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, Cleo7040 - Markisenparameter.Windklasse)
+                Markisenparameter.q = Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, H - Markisenparameter.Windklasse)
 
         End Select
 
@@ -654,7 +655,7 @@ Public Class clsBerechnungen
 
         If Markisenparameter.Tuchgewicht_VP = 0 Then
 
-            Markisenparameter.Tuchgewicht_VP = Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, 27)
+            Markisenparameter.Tuchgewicht_VP = Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, GvpT)
 
         End If
 
@@ -683,9 +684,9 @@ Public Class clsBerechnungen
 
         Markisenparameter.Fw = (Markisenparameter.alpha * Markisenparameter.q * Markisenparameter.Beff * Markisenparameter.Adin)
         Markisenparameter.Fp = ((Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, GPm) + Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, Gvp) + Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, Gfr)) * Markisenparameter.Bnenn + Markisenparameter.Fvpt + Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, Fantr) + (2 * Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, FE)))
-        ' The band also selects the pull-out force parameter, rows 3..8. It is counted once
-        ' per arm.
-        Markisenparameter.Fa = Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, 3 + Markisenparameter.Acount) * Markisenparameter.Anzahl_Arme '/* Wechselfaktor */
+        ' The band also selects the pull-out force parameter, rows FA..FA + 5 (3..8). It is
+        ' counted once per arm.
+        Markisenparameter.Fa = Konsolenparameter(Markisenparameter.Markisentyp.Markisennr, FA + Markisenparameter.Acount) * Markisenparameter.Anzahl_Arme '/* Wechselfaktor */
         Markisenparameter.Fg = 0              '/* zur Info: Befestigungskraft Wand durch Gravitationsmoment */
 
     End Sub
@@ -822,14 +823,14 @@ Public Class clsBerechnungen
         Markisenparameter.Ub = Markisenparameter.Ob - Markisenparameter.Ab
 
         ' n is read from column 1 of this type's row for the current bracket.
-        Markisenparameter.n = Befestigungskräfte(0, (Markisenparameter.Markisentyp.Markisennr - 1) * 8 + Markisenparameter.Konsolennr)
+        Markisenparameter.n = Befestigungskräfte(0, (Markisenparameter.Markisentyp.Markisennr - 1) * Anzahl_Konsolentypen + Markisenparameter.Konsolennr)
 
     End Function
 
     Private Function Konsolenpreis(ByVal Markisenparameter As struct_Markisenparameter) As Double
 
         ' The price sits in the column after the last surface, at AnzBefestigungskräfte + 1.
-        Konsolenpreis = Befestigungskräfte(AnzBefestigungskräfte + 1, (Markisenparameter.Markisentyp.Markisennr - 1) * 8 + Markisenparameter.Konsolennr)
+        Konsolenpreis = Befestigungskräfte(AnzBefestigungskräfte + 1, (Markisenparameter.Markisentyp.Markisennr - 1) * Anzahl_Konsolentypen + Markisenparameter.Konsolennr)
 
     End Function
 
@@ -945,7 +946,7 @@ Public Class clsBerechnungen
 
         '/*** Prüfung Konsolenanzahl untere und obere Konsolenbelastbarkeit ***/
 
-        Zeile = ((Markisenparameter.Markisentyp.Markisennr - 1) * 8) + 1
+        Zeile = ((Markisenparameter.Markisentyp.Markisennr - 1) * Anzahl_Konsolentypen) + 1
 
         '/*** Kosten und Konsole in Markisenparameter packen ****/
 
@@ -1015,7 +1016,7 @@ Public Class clsBerechnungen
                                     ' one of the paired bracket, discounted. The paired
                                     ' bracket's row is found from its letter: A gives 1, C
                                     ' gives 3.
-                                    Konskosten = (int_Konsole * Konsolenpreis(Markisenparameter) + Befestigungskräfte(AnzBefestigungskräfte + 1, ((Markisenparameter.Markisentyp.Markisennr - 1) * 8 + (Asc(Left(org_Konsole, 1)) - 65 + 1)))) * g_Rabatt
+                                    Konskosten = (int_Konsole * Konsolenpreis(Markisenparameter) + Befestigungskräfte(AnzBefestigungskräfte + 1, ((Markisenparameter.Markisentyp.Markisennr - 1) * Anzahl_Konsolentypen + (Asc(Left(org_Konsole, 1)) - 65 + 1)))) * g_Rabatt
                                     Markisenparameter.Konsole = Markisenparameter.Konsole & " / " + CType(Konskosten, Integer).ToString + " EUR"
 
                                 End If
@@ -1047,7 +1048,7 @@ Public Class clsBerechnungen
                             If org_Konsole <> Mid(Markisenparameter.Konsole, 2, 1) Then
 
                                 Markisenparameter.Konsole = Markisenparameter.Konsole & " ; " & akt_Konsole & " + 1" & org_Konsole
-                                Konskosten = (int_Konsole * Konsolenpreis(Markisenparameter) + Befestigungskräfte(AnzBefestigungskräfte + 1, ((Markisenparameter.Markisentyp.Markisennr - 1) * 8 + (Asc(Left(org_Konsole, 1)) - 65 + 1)))) * g_Rabatt
+                                Konskosten = (int_Konsole * Konsolenpreis(Markisenparameter) + Befestigungskräfte(AnzBefestigungskräfte + 1, ((Markisenparameter.Markisentyp.Markisennr - 1) * Anzahl_Konsolentypen + (Asc(Left(org_Konsole, 1)) - 65 + 1)))) * g_Rabatt
                                 Markisenparameter.Konsole = Markisenparameter.Konsole & " / " + CType(Konskosten, Integer).ToString + " EUR"
 
                             End If
@@ -1091,7 +1092,7 @@ Public Class clsBerechnungen
                             Markisenparameter.Konsole = CStr(int_Konsole + 1) & CStr(Chr(65 + Markisenparameter.Konsolennr - 1)) & " / " + CType(Markisenparameter.Preis, Integer).ToString + " EUR"
                             If org_Konsole <> Mid(Markisenparameter.Konsole, 2, 1) Then
                                 Markisenparameter.Konsole = Markisenparameter.Konsole & " ; " & akt_Konsole & " + 1" & org_Konsole
-                                Konskosten = (int_Konsole * Konsolenpreis(Markisenparameter) + Befestigungskräfte(AnzBefestigungskräfte + 1, ((Markisenparameter.Markisentyp.Markisennr - 1) * 8 + (Asc(Left(org_Konsole, 1)) - 65 + 1)))) * g_Rabatt
+                                Konskosten = (int_Konsole * Konsolenpreis(Markisenparameter) + Befestigungskräfte(AnzBefestigungskräfte + 1, ((Markisenparameter.Markisentyp.Markisennr - 1) * Anzahl_Konsolentypen + (Asc(Left(org_Konsole, 1)) - 65 + 1)))) * g_Rabatt
                                 Markisenparameter.Konsole = Markisenparameter.Konsole & " / " + CType(Konskosten, Integer).ToString + " EUR"
                             End If
 
@@ -1117,7 +1118,7 @@ Public Class clsBerechnungen
 
         ' The allowed force gets a 5 % margin. For example, a table value 1600 gives 1680,
         ' which still allows Fb 1650.
-        Kond = (1.05) * Befestigungskräfte(Markisenparameter.Befestigungsuntergrund, ((Markisenparameter.Markisentyp.Markisennr - 1) * 8 + Markisenparameter.Konsolennr))
+        Kond = (1.05) * Befestigungskräfte(Markisenparameter.Befestigungsuntergrund, ((Markisenparameter.Markisentyp.Markisennr - 1) * Anzahl_Konsolentypen + Markisenparameter.Konsolennr))
 
         '/* Prüfung auf Fb(Befestigungskraft) Kond gegenüber Parameter Fb */
 
@@ -1632,16 +1633,15 @@ Public Class clsBerechnungen
 
                                     Case 1
 
-                                        ' Cleo7030 is used only as the number 11, so there are
-                                        ' 12 width columns from 1500 to 7000. Each bracket
+                                        ' There are 12 width columns from 1500 to 7000. Each bracket
                                         ' column spans four cells.
-                                        For Ausfallspalte = 0 To Cleo7030
+                                        For Ausfallspalte = 0 To 11
                                             Zeile = Zeile & CStr(1500 + (Ausfallspalte * 500)) & ";" & ";" & ";" & ";"
                                         Next
 
                                     Case 2, 3
 
-                                        For Ausfallspalte = 0 To Cleo7030
+                                        For Ausfallspalte = 0 To 11
                                             Zeile = Zeile & CStr(1500 + (Ausfallspalte * 500)) & ";"
                                         Next
 
@@ -1654,7 +1654,7 @@ Public Class clsBerechnungen
 
                                     Zeile = CStr(1500 + (Breitenspalte * 500)) & ";"
 
-                                    For Ausfallspalte = 0 To Cleo7030
+                                    For Ausfallspalte = 0 To 11
 
                                         intern_Parameter_Reset(Markisenparameter)
                                         ' The loop names are swapped here: Ausfallspalte steps
