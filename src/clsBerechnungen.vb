@@ -274,7 +274,6 @@ Public Class clsBerechnungen
 
         Dim MyStreamReader As New StreamReader("Markisen.xml")
         Dim inhalt As String
-        Dim Zeile As Integer = 0
         Dim anzAS As Integer
         Dim AS0 As Integer = 0
         Dim AS1 As Integer = 0
@@ -427,8 +426,6 @@ Public Class clsBerechnungen
             Try
                 myclient.Connect("app-server.example", 85)
                 Dim mystream As NetworkStream = myclient.GetStream()
-                Dim i As Boolean
-                Dim u As Integer
 
                 If mystream.CanWrite And mystream.CanRead Then
 
@@ -444,7 +441,7 @@ Public Class clsBerechnungen
                         If mystream.DataAvailable Then
 
                             Dim readbytes As Integer = mystream.Read(bytes, 0, myclient.ReceiveBufferSize)
-                            Dim ReturnData As String = System.Text.ASCIIEncoding.ASCII.GetString(bytes).ToString
+                            Dim ReturnData As String = System.Text.ASCIIEncoding.ASCII.GetString(bytes)
                             ' If "INT:" is missing, InStr returns 0 and the four characters
                             ' are taken from position 4.
                             Dim user As String = Mid(ReturnData, InStr(ReturnData, "INT:") + 4, 4)
@@ -482,8 +479,6 @@ Public Class clsBerechnungen
             Try
                 myclient.Connect("app-server.example", 85)
                 Dim mystream As NetworkStream = myclient.GetStream()
-                Dim i As Boolean
-                Dim u As Integer
 
                 If mystream.CanWrite And mystream.CanRead Then
 
@@ -499,7 +494,7 @@ Public Class clsBerechnungen
                         If mystream.DataAvailable Then
 
                             Dim readbytes As Integer = mystream.Read(bytes, 0, myclient.ReceiveBufferSize)
-                            Dim ReturnData As String = System.Text.ASCIIEncoding.ASCII.GetString(bytes).ToString
+                            Dim ReturnData As String = System.Text.ASCIIEncoding.ASCII.GetString(bytes)
                             Dim user As String = Mid(ReturnData, InStr(ReturnData, "INT:") + 4, 4)
                             If user = "demo" Then
                                 has_data = True
@@ -525,11 +520,6 @@ Public Class clsBerechnungen
 
     Private Function Get_Version_Info() As struct_Version
 
-        Dim myclient As New TcpClient
-        Dim has_data As Boolean
-        Dim Langcode As String
-        Dim i As Boolean
-        Dim u As Integer
 
         Version.Aktuell = akt_Version
         ' The values here are fixed, and no server is contacted.
@@ -794,7 +784,6 @@ Public Class clsBerechnungen
 
     Private Function Parameter_setzen(ByRef Markisenparameter As struct_Markisenparameter) As Boolean
 
-        Dim akt_Korr As Double
         Dim akt_Index As Integer
 
         If Fehler = True Then
@@ -841,15 +830,11 @@ Public Class clsBerechnungen
     ''' </summary>
     Private Function Zulässigkeit_Prüfen(ByRef Markisenparameter As struct_Markisenparameter) As Boolean
 
-        Dim Zeile As Integer
         Dim i As Integer
         Dim akt_Konsole, org_Konsole As String
         Dim int_Konsole As Integer
         Dim Kond As Double
         Dim Konskosten As Double
-        Dim Vermerk As String
-        Dim koeffA As String
-        Dim koeffB As String
         Dim Befestigung As struct_Markisenparameter
         Dim Zulässig As Boolean
 
@@ -946,7 +931,6 @@ Public Class clsBerechnungen
 
         '/*** Prüfung Konsolenanzahl untere und obere Konsolenbelastbarkeit ***/
 
-        Zeile = ((Markisenparameter.Markisentyp.Markisennr - 1) * Anzahl_Konsolentypen) + 1
 
         '/*** Kosten und Konsole in Markisenparameter packen ****/
 
@@ -954,7 +938,7 @@ Public Class clsBerechnungen
 
         ' The format is the total count, a letter A..H for bracket 1..8, " / ", the price and
         ' " EUR". The string handling below assumes a one-digit count.
-        Markisenparameter.Konsole = CStr(CType((Markisenparameter.K * Markisenparameter.Anzahl_Arme), Short)) + CStr(Chr(65 + Markisenparameter.Konsolennr - 1)) + " / " + CType(Markisenparameter.Preis, Integer).ToString + " EUR"
+        Markisenparameter.Konsole = CStr(Markisenparameter.K * Markisenparameter.Anzahl_Arme) + CStr(Chr(65 + Markisenparameter.Konsolennr - 1)) + " / " + CType(Markisenparameter.Preis, Integer).ToString + " EUR"
         int_Konsole = (Markisenparameter.K * Markisenparameter.Anzahl_Arme)
         ' org_Konsole is the first bracket of each pair: 1 and 2 give A, 3 and 4 give C, and
         ' so on.
@@ -1250,7 +1234,6 @@ Public Class clsBerechnungen
     Public Sub Tabelle_generieren(ByRef Markisenparameter As struct_Markisenparameter, ByVal g_Faktor As Double, ByVal mit_Alternativen As Boolean)
 
         Dim Zeile As String
-        Dim Kopfspalte As String
         Dim Ausfallspalte As Integer
         Dim Breitenspalte As Integer
         Dim Markisenspalte As Integer
@@ -1261,8 +1244,6 @@ Public Class clsBerechnungen
         Dim Konsolenwerte(6, 30) As Double
         Dim i As Integer
         Dim FileKonsolen As System.IO.StreamWriter
-        Dim akt_Konsole As String
-        Dim akt_index As Integer
         Dim ix As Integer
 
 
@@ -1371,10 +1352,10 @@ Public Class clsBerechnungen
                                             intern_Parameter_Reset(Markisenparameter)
                                             Markisenparameter.Breite = 1000 + (Breitenspalte * 250)
                                             Markisenparameter.Ausfall = 1500 + (Ausfallspalte * 500)
-                                            Markisenparameter.Befestigungsuntergrund = CType(Befestigungsuntergrund, Short)
+                                            Markisenparameter.Befestigungsuntergrund = Befestigungsuntergrund
                                             Markisenparameter.K = 0
                                             Markisenparameter.n = 0
-                                            Markisenparameter.Windklasse = CType(Windklasse, Short)
+                                            Markisenparameter.Windklasse = Windklasse
 
                                             '/*** Belegmarkise ***/
 
@@ -1426,7 +1407,6 @@ Public Class clsBerechnungen
                                                 End If
 
                                             Catch Kon_Generierungs_Exception As Exception
-                                                Dim Fehler_Nummer = 0
                                             End Try
 
                                             Select Case i
@@ -1472,7 +1452,7 @@ Public Class clsBerechnungen
 
                                                     If (Markisenparameter.Anzahl_Arme > 0) Then
 
-                                                        Zeile = Zeile & " (" & CStr(CType(Markisenparameter.Anzahl_Arme, Integer)) & ")" & ";"
+                                                        Zeile = Zeile & " (" & CStr(Markisenparameter.Anzahl_Arme) & ")" & ";"
 
                                                     Else
 
@@ -1524,7 +1504,6 @@ Public Class clsBerechnungen
     Private Sub Tabelle_generieren_quer(ByRef Markisenparameter As struct_Markisenparameter, ByVal mit_Alternativen As Boolean)
 
         Dim Zeile As String
-        Dim Kopfspalte As String
         Dim Ausfallspalte As Integer
         Dim Breitenspalte As Integer
         Dim Markisenspalte As Integer
@@ -1535,8 +1514,6 @@ Public Class clsBerechnungen
         Dim Konsolenwerte(6, 30) As Double
         Dim i As Integer
         Dim FileKonsolen As System.IO.StreamWriter
-        Dim akt_Konsole As String
-        Dim akt_index As Integer
         Dim ix As Integer
 
         ' ********************* Generieren der 6 Konsolentabellen
@@ -1662,10 +1639,10 @@ Public Class clsBerechnungen
                                         ' 1500..4000.
                                         Markisenparameter.Breite = 1500 + (Ausfallspalte * 500)
                                         Markisenparameter.Ausfall = 1500 + (Breitenspalte * 500)
-                                        Markisenparameter.Befestigungsuntergrund = CType(Befestigungsuntergrund, Short)
+                                        Markisenparameter.Befestigungsuntergrund = Befestigungsuntergrund
                                         Markisenparameter.K = 0
                                         Markisenparameter.n = 0
-                                        Markisenparameter.Windklasse = CType(Windklasse, Short)
+                                        Markisenparameter.Windklasse = Windklasse
 
                                         '/*** Belegmarkise ***/
 
@@ -1706,7 +1683,6 @@ Public Class clsBerechnungen
                                             End If
 
                                         Catch Kon_Generierungs_Exception As Exception
-                                            Dim Fehler_Nummer = 0
                                         End Try
 
                                         Select Case i
@@ -1751,7 +1727,7 @@ Public Class clsBerechnungen
 
                                                 If (Markisenparameter.Anzahl_Arme > 0) Then
 
-                                                    Zeile = Zeile & " (" & CStr(CType(Markisenparameter.Anzahl_Arme, Integer)) & ")" & ";"
+                                                    Zeile = Zeile & " (" & CStr(Markisenparameter.Anzahl_Arme) & ")" & ";"
 
                                                 Else
 
@@ -1796,7 +1772,6 @@ Public Class clsBerechnungen
     ''' </summary>
     Private Sub AS400_Tabelle_generieren(ByRef Markisenparameter As struct_Markisenparameter)
 
-        Dim Kopfspalte As String
         Dim Ausfallspalte As Integer
         Dim Breitenspalte As Integer
         Dim Markisenspalte As Integer
@@ -1811,8 +1786,6 @@ Public Class clsBerechnungen
         Dim Zeile As String
         Dim Zeile1 As String
         Dim Zeile2 As String
-        Dim akt_Konsole As String
-        Dim akt_index As Integer
         Dim ix As Integer
 
         ' ********************* Generieren der 6 Konsolentabellen
@@ -1897,7 +1870,7 @@ Public Class clsBerechnungen
                                         ' Widths run from 1250 to 7000 in steps of 250.
                                         Markisenparameter.Breite = 1250 + (Breitenspalte * 250)
                                         Markisenparameter.Ausfall = 1500 + (Ausfallspalte * 500)
-                                        Markisenparameter.Windklasse = CType(Windklasse, Short)
+                                        Markisenparameter.Windklasse = Windklasse
 
                                         Markisenparameter.Montageplatte = False
 
@@ -1920,7 +1893,7 @@ Public Class clsBerechnungen
 
                                             intern_Parameter_Reset(Markisenparameter)
 
-                                            Markisenparameter.Befestigungsuntergrund = CType(Befestigungsuntergrund, Short)
+                                            Markisenparameter.Befestigungsuntergrund = Befestigungsuntergrund
                                             Markisenparameter.K = 0
                                             Markisenparameter.n = 0
                                             Markisenparameter.VWS = i
@@ -2012,7 +1985,6 @@ Public Class clsBerechnungen
         Dim Konsolenzeile As String
         Dim Konsolenzeile1 As String
         Dim Zeile As String
-        Dim Zeilennummer As Integer
         Dim Spaltennummer As Integer
 
         If Fehler = True Then
@@ -2021,8 +1993,6 @@ Public Class clsBerechnungen
 
         End If
 
-        Dim i As Integer = 0
-        Dim n As Integer
         Dim k As Integer = 2
 
         FileKonsolen = New System.IO.StreamReader("Konsolen_WK" & CStr(k) & ".csv")        'Konsolentabelle neu
@@ -2132,10 +2102,8 @@ Public Class clsBerechnungen
         '/********************** Zwischenwerte mit 0 vorbelegen **********************/ 
         '
         Dim Zulässig As Boolean
-        Dim Ok As Boolean
         Dim i As Integer
         Dim arrayindex As Integer
-        Dim Befestigung As struct_Markisenparameter
 
         ' g_Rabatt is recomputed from Rabatt and the price factor on every search. For
         ' example, Rabatt 15 gives 0.85, and 1.7 with a table run's factor 2.
@@ -2207,7 +2175,6 @@ Public Class clsBerechnungen
             intern_Parameter_Reset(Markisenparameter)
 
             '/*** Markisenparameter **/
-            Ok = False
             arrayindex = 1
 
             ' Wall mounting searches bracket rows 1..4 and ceiling mounting searches rows
