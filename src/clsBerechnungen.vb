@@ -1612,14 +1612,14 @@ Public Class clsBerechnungen
 
                                         ' There are 12 width columns from 1500 to 7000. Each bracket
                                         ' column spans four cells.
-                                        For Ausfallspalte = 0 To 11
-                                            Zeile = Zeile & CStr(1500 + (Ausfallspalte * 500)) & ";" & ";" & ";" & ";"
+                                        For Breitenspalte = 0 To 11
+                                            Zeile = Zeile & CStr(1500 + (Breitenspalte * 500)) & ";" & ";" & ";" & ";"
                                         Next
 
                                     Case 2, 3
 
-                                        For Ausfallspalte = 0 To 11
-                                            Zeile = Zeile & CStr(1500 + (Ausfallspalte * 500)) & ";"
+                                        For Breitenspalte = 0 To 11
+                                            Zeile = Zeile & CStr(1500 + (Breitenspalte * 500)) & ";"
                                         Next
 
                                 End Select
@@ -1627,18 +1627,15 @@ Public Class clsBerechnungen
                                 FileKonsolen.WriteLine(Zeile)
                                 FileKonsolen.Flush()
 
-                                For Breitenspalte = 0 To 5
+                                For Ausfallspalte = 0 To 5
 
-                                    Zeile = CStr(1500 + (Breitenspalte * 500)) & ";"
+                                    Zeile = CStr(1500 + (Ausfallspalte * 500)) & ";"
 
-                                    For Ausfallspalte = 0 To 11
+                                    For Breitenspalte = 0 To 11
 
                                         intern_Parameter_Reset(Markisenparameter)
-                                        ' The loop names are swapped here: Ausfallspalte steps
-                                        ' the width and Breitenspalte the projection,
-                                        ' 1500..4000.
-                                        Markisenparameter.Breite = 1500 + (Ausfallspalte * 500)
-                                        Markisenparameter.Ausfall = 1500 + (Breitenspalte * 500)
+                                        Markisenparameter.Breite = 1500 + (Breitenspalte * 500)
+                                        Markisenparameter.Ausfall = 1500 + (Ausfallspalte * 500)
                                         Markisenparameter.Befestigungsuntergrund = Befestigungsuntergrund
                                         Markisenparameter.K = 0
                                         Markisenparameter.n = 0
@@ -1670,14 +1667,14 @@ Public Class clsBerechnungen
                                         Try
 
                                             If Befestigungsstreifen = 1 And Befestigungsuntergrund = 1 Then
-                                                Konsolenwerte(Breitenspalte, Ausfallspalte) = Markisenparameter.Preis 'Vormerken der Konsolenpreise
+                                                Konsolenwerte(Ausfallspalte, Breitenspalte) = Markisenparameter.Preis 'Vormerken der Konsolenpreise
                                                 Markisenparameter.Preis = 0 '/* Der Preis aller weiteren Markisensatz und Wandverstärkung ist 0 */
 
                                                 If Mid(Markisenparameter.Konsole, 1, 1) <> "-" Then Markisenparameter.Konsole = Mid(Markisenparameter.Konsole, 1, 5) & CType(Markisenparameter.Preis, Integer).ToString + " EUR"
 
                                             Else
 
-                                                Markisenparameter.Preis -= Konsolenwerte(Breitenspalte, Ausfallspalte)
+                                                Markisenparameter.Preis -= Konsolenwerte(Ausfallspalte, Breitenspalte)
                                                 If Mid(Markisenparameter.Konsole, 1, 1) <> "-" Then Markisenparameter.Konsole = Mid(Markisenparameter.Konsole, 1, 5) & CType(Markisenparameter.Preis, Integer).ToString + " EUR"
 
                                             End If
