@@ -520,7 +520,6 @@ Public Class clsBerechnungen
 
     Private Function Get_Version_Info() As struct_Version
 
-
         Version.Aktuell = akt_Version
         ' The values here are fixed, and no server is contacted.
         Version.Server = "9999999"
@@ -930,7 +929,6 @@ Public Class clsBerechnungen
         Next
 
         '/*** Prüfung Konsolenanzahl untere und obere Konsolenbelastbarkeit ***/
-
 
         '/*** Kosten und Konsole in Markisenparameter packen ****/
 
